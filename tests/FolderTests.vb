@@ -1,7 +1,12 @@
 ' Run under Xvfb with MONO_IOMAP=all, one test at a time: the dialogs are really shown.
 Public Class FolderTests
+	Implements IDisposable
 	Private ReadOnly Root As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "top")).FullName
 	Private Changes As Integer
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		Directory.Delete(Path.GetDirectoryName(Root), True)
+	End Sub
 
 	' A ucFolder on a shown form, as a host program has it.
 	Private Function Host(ByVal S As String) As ucFolder
