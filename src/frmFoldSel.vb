@@ -45,6 +45,7 @@ Friend Class frmFoldSel
 			My.Computer.FileSystem.CreateDirectory(T)
 			ShowDir(T)
 		End If
+		F.Dispose()
 	End Sub
 	
 	Private Sub OkBtn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OkBtn.Click

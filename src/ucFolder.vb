@@ -62,6 +62,7 @@ Public Class ucFolder
 			Folder = F.Path
 			RaiseEvent FolderChanged(Me, Nothing)
 		End If
+		F.Dispose()
 		F = Nothing
 	End Sub
 	
