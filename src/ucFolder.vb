@@ -24,20 +24,18 @@ Public Class ucFolder
 		End Set
 	End Property
 	Public Sub SetPath(ByVal S As String)
-		Dim T As String
-		T = S
-		If T <> "" Then
+		If S <> "" Then
 			' Drive roots like "C:\" and the bare "\\" keep their backslash; other paths lose one
 			' trailing backslash, so "D:\Data\" becomes "D:\Data".
-			If UCase(T) Like "[A-Z]:\" = False Then
-				If T <> "\\" Then
-					If T.EndsWith("\") Then
-						T = Mid(T, 1, T.Length - 1)
+			If UCase(S) Like "[A-Z]:\" = False Then
+				If S <> "\\" Then
+					If S.EndsWith("\") Then
+						S = Mid(S, 1, S.Length - 1)
 					End If
 				End If
 			End If
 		End If
-		Folder = T
+		Folder = S
 	End Sub
 	
 	Public Sub SetFolder(ByVal S As String, ByVal ST As String)
